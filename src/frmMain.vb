@@ -92,7 +92,7 @@ Public Class frmMain
         End Try
     End Sub
 
-    Private Sub EditMenu_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EditMenu_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles BearbeitenMenuItem.Popup
         Try
             RueckgaengigMenuItem.Enabled = CType(TabControl1.SelectedTab.Controls(0), Scintilla).UndoRedo.CanUndo
             AusschneidenMenuItem.Enabled = CType(TabControl1.SelectedTab.Controls(0), Scintilla).Clipboard.CanCut
@@ -421,7 +421,7 @@ Public Class frmMain
                 HTTPFileWrite.Post.Add("pass", password)
                 HTTPFileWrite.Post.Add("id", choosencomputer.ToString())
                 HTTPFileWrite.Post.Add("file", choosenfile)
-                HTTPFileWrite.Post.Add("content", CType(TabControl1.SelectedTab.Controls(0), Scintilla).Text)
+                HTTPFileWrite.Post.Add("content", clsCrypto.ToBase64(CType(TabControl1.SelectedTab.Controls(0), Scintilla).Text))
                 HTTPFileWrite.SubmitASync()
                 CType(TabControl1.SelectedTab.Tag, TagData).online = True
                 CType(TabControl1.SelectedTab.Tag, TagData).id = choosencomputer

@@ -1,0 +1,3 @@
+Public Class diaException
+
+End Class
