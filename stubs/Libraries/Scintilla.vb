@@ -42,15 +42,15 @@ Namespace ScintillaNET
                 Return MyBase.Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
             End Get
             Set(ByVal value As String)
-                MyBase.Text = value
+                MyBase.Text = value.Replace(vbCrLf, vbLf)
             End Set
         End Property
 
         ''' <summary>Replaces each line that the selection touches by what change makes of it.</summary>
         Friend Sub ChangeLines(ByVal change As Func(Of String, String))
             Dim content As String = MyBase.Text.Replace(vbCrLf, vbLf)
-            Dim selectionEnd As Integer = SelectionStart + SelectionLength
-            If SelectionLength > 0 AndAlso content(selectionEnd - 1) = vbLf Then selectionEnd -= 1
+            Dim selectionEnd As Integer = SelectionStart + SelectedText.Length
+            If SelectedText.EndsWith(vbLf) Then selectionEnd -= 1
             Dim first As Integer = If(SelectionStart = 0, 0, content.LastIndexOf(vbLf, SelectionStart - 1) + 1)
             Dim last As Integer = content.IndexOf(vbLf, selectionEnd)
             If last < 0 Then last = content.Length
@@ -123,8 +123,9 @@ Namespace ScintillaNET
             editor.Copy()
         End Sub
 
+        ''' <summary>Pastes plain text, as Scintilla does.</summary>
         Public Sub Paste()
-            editor.Paste()
+            editor.Paste(DataFormats.GetFormat(DataFormats.UnicodeText))
         End Sub
     End Class
 
@@ -159,9 +160,8 @@ Namespace ScintillaNET
                     Dim find As String = InputBox("Suchen nach:", "Ersetzen")
                     If find = "" Then Return
                     Dim replacement As String = InputBox("Ersetzen durch:", "Ersetzen")
-                    Dim content As String = editor.Text.Replace(find, replacement)
                     editor.SelectAll()
-                    editor.SelectedText = content
+                    editor.SelectedText = editor.Text.Replace(find, replacement).Replace(vbCrLf, vbLf)
             End Select
         End Sub
     End Class
