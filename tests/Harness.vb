@@ -55,6 +55,7 @@ Public Module Harness
                     End With
                 End Try
             End Sub)
+        worker.IsBackground = True
         worker.SetApartmentState(ApartmentState.STA)
         worker.Start()
         Assert.True(worker.Join(60000), "The test did not end within a minute.")
@@ -73,13 +74,17 @@ Public Module Harness
         handled.Add(dialog)
         Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         Messages.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
-        Try
-            If answers.Count = 0 Then Throw New Xunit.Sdk.XunitException("Unexpected dialog: " & Messages.Last())
-            answers.Dequeue()(dialog)
-        Catch ex As Exception
-            failure = If(failure, ex)
-            dialog.DialogResult = DialogResult.Abort
-        End Try
+        ' The step runs from the message loop, not inside this tick, so that the dialogs it opens get answered too.
+        Dim [step] As Action(Of Form) = If(answers.Count = 0, Nothing, answers.Dequeue())
+        dialog.BeginInvoke(Sub()
+                               Try
+                                   If [step] Is Nothing Then Throw New Xunit.Sdk.XunitException("Unexpected dialog: " & Messages.Last())
+                                   [step](dialog)
+                               Catch ex As Exception
+                                   failure = If(failure, ex)
+                                   dialog.DialogResult = DialogResult.Abort
+                               End Try
+                           End Sub)
     End Sub
 
     Public Function Press(ByVal result As DialogResult) As Action(Of Form)
