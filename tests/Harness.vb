@@ -68,10 +68,10 @@ Public Module Harness
     End Sub
 
     Private Sub AnswerDialog(ByVal sender As Object, ByVal e As EventArgs)
-        handled.RemoveWhere(Function(form) Not form.Visible)
         Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(form) form.Modal AndAlso form.Visible AndAlso Not handled.Contains(form))
         If dialog Is Nothing Then Return
         handled.Add(dialog)
+        AddHandler dialog.VisibleChanged, AddressOf Unhandle
         Dim text As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         Messages.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
         ' The step runs from the message loop, not inside this tick, so that the dialogs it opens get answered too.
@@ -85,6 +85,13 @@ Public Module Harness
                                    dialog.DialogResult = DialogResult.Abort
                                End Try
                            End Sub)
+    End Sub
+
+    Private Sub Unhandle(ByVal sender As Object, ByVal e As EventArgs)
+        Dim dialog As Form = CType(sender, Form)
+        If dialog.Visible Then Return
+        handled.Remove(dialog)
+        RemoveHandler dialog.VisibleChanged, AddressOf Unhandle
     End Sub
 
     Public Function Press(ByVal result As DialogResult) As Action(Of Form)

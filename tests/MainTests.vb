@@ -45,4 +45,119 @@ Public Class MainTests
                 Assert.Equal("print(""hallo"")", Editor(main).Text)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SaveLocalTabWritesItsFile()
+        Run(Sub()
+                File.WriteAllText("test.lua", "x = 1")
+                Dim main = Start()
+                Answer(Choosing(main.localopen, Path.GetFullPath("test.lua")))
+                main.LokaleDateiMenuItem.PerformClick()
+                Editor(main).Text = "x = 2"
+                main.SaveToolStripButton.PerformClick()
+                Assert.Equal("x = 2", File.ReadAllText("test.lua"))
+                Assert.True(CType(main.TabControl1.SelectedTab.Tag, TecEdit.TagData).saved)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveNewTabAsksForFileName()
+        Run(Sub()
+                Dim main = Start()
+                Editor(main).Text = "x = 3"
+                Answer(Choosing(main.SaveFileDialog1, Path.GetFullPath("neu.lua")))
+                main.SpeichernMenuItem.PerformClick()
+                Assert.Equal("x = 3", File.ReadAllText("neu.lua"))
+                Assert.Equal("neu.lua", main.TabControl1.SelectedTab.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveLocallyAndToMissingFolder()
+        Run(Sub()
+                Dim main = Start()
+                Editor(main).Text = "x = 4"
+                Answer(Choosing(main.localsave, Path.GetFullPath("kopie.lua")))
+                main.LokalSpeichernMenuItem.PerformClick()
+                Assert.Equal("x = 4", File.ReadAllText("kopie.lua"))
+                Answer(Sub(dialog)
+                           Try
+                               Choosing(main.localsave, Path.GetFullPath("fehlt/kopie.lua"))(dialog)
+                           Catch ex As InvalidOperationException
+                               ' Mono can't show the dialog again from within its own FileOk.
+                           End Try
+                           dialog.DialogResult = DialogResult.Cancel
+                       End Sub, Press(DialogResult.OK))
+                main.LokalSpeichernMenuItem.PerformClick()
+                Assert.StartsWith("Der angewählte Pfad existiert nicht!", Messages(2))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveUnderRefusedNameShowsError()
+        Run(Sub()
+                File.WriteAllText("test.lua", "x = 1")
+                Dim main = Start()
+                Answer(Choosing(main.localopen, Path.GetFullPath("test.lua")), Press(DialogResult.OK))
+                main.LokaleDateiMenuItem.PerformClick()
+                ' The file dialog itself refuses the one character that Linux refuses in a name.
+                CType(main.TabControl1.SelectedTab.Tag, TecEdit.TagData).filename = "a" & vbNullChar & "b.lua"
+                main.SpeichernMenuItem.PerformClick()
+                Assert.Equal("TecEdit - Fehler!", Messages(1))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ViewHidesAndShowsBars()
+        Run(Sub()
+                Dim main = Start()
+                main.SymbolleisteMenuItem.PerformClick()
+                main.StatusleisteMenuItem.PerformClick()
+                Assert.False(main.ToolStrip.Visible Or main.StatusStrip.Visible Or main.SymbolleisteMenuItem.Checked)
+                main.SymbolleisteMenuItem.PerformClick()
+                main.StatusleisteMenuItem.PerformClick()
+                Assert.True(main.ToolStrip.Visible And main.StatusStrip.Visible And main.StatusleisteMenuItem.Checked)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CloseTabFromItsMenuAndLastOneEnds()
+        Run(Sub()
+                Dim main = Start()
+                main.NeueDateiMenuItem.PerformClick()
+                Dim contexttab = GetType(TecEdit.frmMain).GetField("contexttab", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                contexttab.SetValue(main, 1)
+                main.MenuItem1.PerformClick()
+                Assert.Equal(1, main.TabControl1.TabCount)
+                contexttab.SetValue(main, 0)
+                Answer(Press(DialogResult.OK))
+                main.MenuItem1.PerformClick()
+                Assert.StartsWith("Achtung! TecEdit wird beendet", Messages.Single())
+                Assert.True(main.IsDisposed)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsNameAndVersion()
+        Run(Sub()
+                Dim main = Start()
+                Answer(Sub(dialog)
+                           Dim about = CType(dialog, TecEdit.diaAbout)
+                           Assert.Equal("TecEdit", about.lblProductName.Text)
+                           Assert.Equal("Version 1.0.0.0", about.lblVersion.Text)
+                           about.btnOK.PerformClick()
+                       End Sub)
+                main.InfoMenuItem.PerformClick()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CryptoHelpers()
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+        Assert.Equal("e8636ea013e682faf61f56ce1cb1ab5c", TecEdit.clsCrypto.MD5StringHash("geheim"))
+        Assert.Equal("0cc175b9c0f1b6a831c399e269772661", TecEdit.clsCrypto.MD5StringHash("a"))
+        Assert.Equal({"512 Bytes", "1.50 KB", "1.50 MB", "2.00 GB", "0 bytes"},
+                     {512, 1536, 1572864, 2147483648.0, -1}.Select(Function(size) TecEdit.clsCrypto.GetFileSize(CSng(size))))
+        Assert.Equal("w6Q=", TecEdit.clsCrypto.ToBase64("ä"))
+    End Sub
 End Class
