@@ -19,6 +19,7 @@ Public Class diaLogin
                 frmMain.hostname = host
                 frmMain.username = txtUsername.Text
                 frmMain.password = hash
+                frmMain.UpdateController1.checkForUpdatesAsync()
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             Else
                 MessageBox.Show("Deine Benutzerdaten stimmen nicht überein! Bitte versuche es erneut.", "TecEdit", MessageBoxButtons.OK, MessageBoxIcon.Error)
