@@ -1,5 +1,12 @@
 Public Class MainTests
 
+    ''' <summary>Writes a local file and opens it through Datei > Lokale Datei öffnen.</summary>
+    Private Shared Sub OpenLocal(ByVal main As TecEdit.frmMain, ByVal content As String)
+        File.WriteAllText("test.lua", content)
+        Answer(Choosing(main.localopen, Path.GetFullPath("test.lua")))
+        main.LokaleDateiMenuItem.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub StartWithLoginFileShowsUserAndNewTab()
         Run(Sub()
@@ -37,10 +44,8 @@ Public Class MainTests
     <Fact>
     Public Sub OpenLocalFile()
         Run(Sub()
-                File.WriteAllText("test.lua", "print(""hallo"")")
                 Dim main = Start()
-                Answer(Choosing(main.localopen, Path.GetFullPath("test.lua")))
-                main.LokaleDateiMenuItem.PerformClick()
+                OpenLocal(main, "print(""hallo"")")
                 Assert.Equal("test.lua", main.TabControl1.TabPages.Cast(Of TabPage).Single().Text)
                 Assert.Equal("print(""hallo"")", Editor(main).Text)
             End Sub)
@@ -49,10 +54,8 @@ Public Class MainTests
     <Fact>
     Public Sub SaveLocalTabWritesItsFile()
         Run(Sub()
-                File.WriteAllText("test.lua", "x = 1")
                 Dim main = Start()
-                Answer(Choosing(main.localopen, Path.GetFullPath("test.lua")))
-                main.LokaleDateiMenuItem.PerformClick()
+                OpenLocal(main, "x = 1")
                 Editor(main).Text = "x = 2"
                 main.SaveToolStripButton.PerformClick()
                 Assert.Equal("x = 2", File.ReadAllText("test.lua"))
@@ -96,10 +99,9 @@ Public Class MainTests
     <Fact>
     Public Sub SaveUnderRefusedNameShowsError()
         Run(Sub()
-                File.WriteAllText("test.lua", "x = 1")
                 Dim main = Start()
-                Answer(Choosing(main.localopen, Path.GetFullPath("test.lua")), Press(DialogResult.OK))
-                main.LokaleDateiMenuItem.PerformClick()
+                OpenLocal(main, "x = 1")
+                Answer(Press(DialogResult.OK))
                 ' The file dialog itself refuses the one character that Linux refuses in a name.
                 CType(main.TabControl1.SelectedTab.Tag, TecEdit.TagData).filename = "a" & vbNullChar & "b.lua"
                 main.SpeichernMenuItem.PerformClick()

@@ -17,22 +17,6 @@ Public Class ServerTests
     End Function
 
     <Fact>
-    Public Sub FirstStartLogsInAndWritesLoginFile()
-        Run(Sub()
-                Answer(Sub(dialog)
-                           Dim login = CType(dialog, TecEdit.diaLogin)
-                           login.txtHostname.Text = Hostname
-                           login.txtUsername.Text = User
-                           login.txtPassword.Text = Password
-                           login.btnOK.PerformClick()
-                       End Sub)
-                Dim main = Start()
-                Assert.Equal("Angemeldet als " & User, main.ToolStripStatusLabel.Text)
-                Assert.Equal({Hostname, User, TecEdit.clsCrypto.MD5StringHash(Password)}, File.ReadAllText("login").Split({vbCrLf}, StringSplitOptions.None))
-            End Sub, loggedIn:=False)
-    End Sub
-
-    <Fact>
     Public Sub WrongPasswordInLoginFileDeletesItAndRestarts()
         Run(Sub()
                 File.WriteAllText("login", Hostname & vbCrLf & User & vbCrLf & TecEdit.clsCrypto.MD5StringHash("falsch"))
@@ -59,7 +43,7 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Public Sub LoginDialogRefusesEmptyFieldsAndWrongData()
+    Public Sub FirstStartLogsInAfterRefusingEmptyFieldsAndWrongData()
         Run(Sub()
                 Answer(Sub(dialog)
                            Dim login = CType(dialog, TecEdit.diaLogin)
@@ -74,7 +58,8 @@ Public Class ServerTests
                        End Sub, Press(DialogResult.OK), Press(DialogResult.OK))
                 Dim main = Start()
                 Assert.Equal({"TecEdit - Anmelden", "Bitte fülle alle Felder aus!", "Deine Benutzerdaten stimmen nicht überein! Bitte versuche es erneut."}, Messages)
-                Assert.Equal(Hostname, main.hostname)
+                Assert.Equal("Angemeldet als " & User, main.ToolStripStatusLabel.Text)
+                Assert.Equal({Hostname, User, TecEdit.clsCrypto.MD5StringHash(Password)}, File.ReadAllText("login").Split({vbCrLf}, StringSplitOptions.None))
             End Sub, loggedIn:=False)
     End Sub
 
