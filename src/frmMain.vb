@@ -288,7 +288,7 @@ Public Class frmMain
         CType(TabControl1.SelectedTab.Tag, TagData).filename = IO.Path.GetFileName(SaveFileDialog1.FileName)
         CType(TabControl1.SelectedTab.Tag, TagData).path = IO.Path.GetDirectoryName(SaveFileDialog1.FileName)
         TabControl1.SelectedTab.Text = IO.Path.GetFileName(SaveFileDialog1.FileName)
-        SaveCurrentTabPage()
+        BeginInvoke(New MethodInvoker(AddressOf SaveCurrentTabPage))
     End Sub
     Public Sub SaveCurrentTabPage()
         CType(TabControl1.SelectedTab.Tag, TagData).saved = True
@@ -331,19 +331,19 @@ Public Class frmMain
             diaException.ShowDialog()
         Catch ex As System.IO.PathTooLongException
             MessageBox.Show("Der ausgewählte Pfad/Dateiname ist zu lang! Maximale Dateilänge auf Windows FAT32/NTFS Dateisystemen beträgt 260 Zeichen!", "TecEdit - Fehler!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            localsave.ShowDialog()
+            e.Cancel = True
         Catch ex As System.IO.DirectoryNotFoundException
             MessageBox.Show("Der angewählte Pfad existiert nicht! Bitte versuche es erneut.", "TecEdit - Fehler!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            localsave.ShowDialog()
+            e.Cancel = True
         Catch ex As System.IO.IOException
             MessageBox.Show("Beim Schreiben der Datei ist ein E/A Fehler aufgetreten! Dies kann z.B. passiert sein, weil der Speicherpfad während des Vorgangs entfernt wurde. (USB-Stick o.Ä.)", "TecEdit - Fehler!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            localsave.ShowDialog()
+            e.Cancel = True
         Catch ex As System.UnauthorizedAccessException
             MessageBox.Show("Es bestehen keine Schreibrechte auf die erforderliche Datei!", "TecEdit - Fehler!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            localsave.ShowDialog()
+            e.Cancel = True
         Catch ex As System.NotSupportedException
             MessageBox.Show("Fehler im Dateinamen!", "TecEdit - Fehler!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            localsave.ShowDialog()
+            e.Cancel = True
         Catch ex As Exception
             diaException.ShowDialog()
         End Try

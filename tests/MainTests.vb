@@ -68,8 +68,10 @@ Public Class MainTests
         Run(Sub()
                 Dim main = Start()
                 Editor(main).Text = "x = 3"
-                Answer(Choosing(main.SaveFileDialog1, Path.GetFullPath("neu.lua")))
+                Answer(Choosing(main.SaveFileDialog1, Path.GetFullPath("fehlt/neu.lua")), Press(DialogResult.OK), Choosing(main.SaveFileDialog1, Path.GetFullPath("neu.lua")))
                 main.SpeichernMenuItem.PerformClick()
+                WaitFor(Function() File.Exists("neu.lua"))
+                Assert.StartsWith("Der angewählte Pfad existiert nicht!", Messages(1))
                 Assert.Equal("x = 3", File.ReadAllText("neu.lua"))
                 Assert.Equal("neu.lua", main.TabControl1.SelectedTab.Text)
             End Sub)
@@ -83,16 +85,14 @@ Public Class MainTests
                 Answer(Choosing(main.localsave, Path.GetFullPath("kopie.lua")))
                 main.LokalSpeichernMenuItem.PerformClick()
                 Assert.Equal("x = 4", File.ReadAllText("kopie.lua"))
+                ' After the message the same dialog lets the user choose again.
                 Answer(Sub(dialog)
-                           Try
-                               Choosing(main.localsave, Path.GetFullPath("fehlt/kopie.lua"))(dialog)
-                           Catch ex As InvalidOperationException
-                               ' Mono can't show the dialog again from within its own FileOk.
-                           End Try
-                           dialog.DialogResult = DialogResult.Cancel
+                           Choosing(main.localsave, Path.GetFullPath("fehlt/kopie.lua"))(dialog)
+                           Choosing(main.localsave, Path.GetFullPath("zweite.lua"))(dialog)
                        End Sub, Press(DialogResult.OK))
                 main.LokalSpeichernMenuItem.PerformClick()
                 Assert.StartsWith("Der angewählte Pfad existiert nicht!", Messages(2))
+                Assert.Equal("x = 4", File.ReadAllText("zweite.lua"))
             End Sub)
     End Sub
 
