@@ -236,6 +236,7 @@ Public Class frmMain
                 If rect.Contains(e.Location) Then
                     contexttab = index
                     ContextMenu1.Show(TabControl1, e.Location)
+                    Exit For
                 End If
             Next
         End If

@@ -122,18 +122,36 @@ Public Class MainTests
             End Sub)
     End Sub
 
+    ''' <summary>Right-clicks the header of the tab at index and clicks "Beenden" in the menu that shows.</summary>
+    Private Shared Sub CloseFromTabMenu(ByVal main As TecEdit.frmMain, ByVal index As Integer)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        main.BeginInvoke(Sub()
+                             Dim shown = CType(GetType(Menu).GetField("Wnd", flags).GetValue(main.ContextMenu1), Control)
+                             Dim item = CType(GetType(MenuItem).GetField("bounds", flags).GetValue(main.MenuItem1), Drawing.Rectangle)
+                             Dim click = shown.PointToScreen(item.Location + New Drawing.Size(5, 5))
+                             Dim tracker = GetType(Menu).GetField("tracker", flags).GetValue(main.ContextMenu1)
+                             For Each handler In {"OnMouseDown", "OnMouseUp"}
+                                 tracker.GetType().GetMethod(handler).Invoke(tracker, {New MouseEventArgs(MouseButtons.Left, 1, click.X, click.Y, 0)})
+                             Next
+                         End Sub)
+        Dim header = main.TabControl1.GetTabRect(index)
+        GetType(Control).GetMethod("OnMouseUp", flags).Invoke(main.TabControl1, {New MouseEventArgs(MouseButtons.Right, 1, header.X + 5, header.Y + 5, 0)})
+    End Sub
+
     <Fact>
     Public Sub CloseTabFromItsMenuAndLastOneEnds()
         Run(Sub()
                 Dim main = Start()
                 main.NeueDateiMenuItem.PerformClick()
-                Dim contexttab = GetType(TecEdit.frmMain).GetField("contexttab", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                contexttab.SetValue(main, 1)
-                main.MenuItem1.PerformClick()
+                main.NeueDateiMenuItem.PerformClick()
+                main.TabControl1.TabPages(0).Text = "erstes"
+                CloseFromTabMenu(main, 0)
+                Assert.DoesNotContain("erstes", main.TabControl1.TabPages.Cast(Of TabPage).Select(Function(tab) tab.Text))
+                Assert.Equal(2, main.TabControl1.TabCount)
+                CloseFromTabMenu(main, 1)
                 Assert.Equal(1, main.TabControl1.TabCount)
-                contexttab.SetValue(main, 0)
                 Answer(Press(DialogResult.OK))
-                main.MenuItem1.PerformClick()
+                CloseFromTabMenu(main, 0)
                 Assert.StartsWith("Achtung! TecEdit wird beendet", Messages.Single())
                 Assert.True(main.IsDisposed)
             End Sub)
