@@ -5,19 +5,25 @@ Public Class EditorTests
         Run(Sub()
                 Dim main = Start()
                 Dim text = Editor(main)
-                text.Text = "print(1)"
+                Dim lines = "zeile eins" & vbCrLf & "zeile zwei" & vbCrLf & "zeile drei"
+                text.Text = lines
                 main.AlleauswaehlenMenuItem.PerformClick()
-                Assert.Equal(8, text.SelectionLength)
                 main.ToolStripButton2.PerformClick()
                 main.AusschneidenMenuItem.PerformClick()
                 Assert.Equal("", text.Text)
+                main.RueckgaengigMenuItem.PerformClick()
+                Assert.Equal(lines, text.Text)
+                main.WiederholenMenuItem.PerformClick()
+                Assert.Equal("", text.Text)
                 main.EinfuegenMenuItem.PerformClick()
                 main.EinfügenToolStripMenuItem.PerformClick()
-                Assert.Equal("print(1)print(1)", text.Text)
+                Assert.Equal(lines & lines, text.Text)
                 main.RueckgaengigMenuItem.PerformClick()
-                Assert.Equal("print(1)", text.Text)
+                Assert.Equal(lines, text.Text)
+                text.SelectedText = "x"
                 main.WiederholenMenuItem.PerformClick()
-                Assert.Equal("print(1)print(1)", text.Text)
+                Assert.StartsWith("x", text.Text)
+                Assert.False(text.UndoRedo.CanRedo)
             End Sub)
     End Sub
 

@@ -1,6 +1,6 @@
 ' Stand-in for ScintillaNET, the code editor control that rests on a Windows DLL: a RichTextBox with the members
-' the editor calls. Undo, redo, the clipboard and selection are the text box's own; margins and the pop-up setting
-' are kept, not drawn; there is no syntax colouring.
+' the editor calls. The clipboard and selection are the text box's own; undo and redo keep their own history of the
+' text; margins and the pop-up setting are kept, not drawn; there is no syntax colouring.
 Namespace ScintillaNET
 
     Public Enum BindableCommand
@@ -18,17 +18,13 @@ Namespace ScintillaNET
         Public ReadOnly Property NativeInterface As New NativeInterface
         Public ReadOnly Property Commands As Commands
         Public ReadOnly Property Clipboard As Clipboard
+        Public ReadOnly Property UndoRedo As UndoRedo
 
         Public Sub New()
             Commands = New Commands(Me)
             Clipboard = New Clipboard(Me)
+            UndoRedo = New UndoRedo(Me)
         End Sub
-
-        Public ReadOnly Property UndoRedo As RichTextBox
-            Get
-                Return Me
-            End Get
-        End Property
 
         Public ReadOnly Property Selection As RichTextBox
             Get
@@ -60,8 +56,62 @@ Namespace ScintillaNET
         End Sub
 
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
-            Return Commands.ExecuteBinding(keyData) OrElse MyBase.ProcessCmdKey(msg, keyData)
+            If keyData = (Keys.Control Or Keys.Z) Then
+                UndoRedo.Undo()
+            ElseIf keyData = (Keys.Control Or Keys.Y) Then
+                UndoRedo.Redo()
+            Else
+                Return Commands.ExecuteBinding(keyData) OrElse MyBase.ProcessCmdKey(msg, keyData)
+            End If
+            Return True
         End Function
+    End Class
+
+    ''' <summary>The text's history: each change of the text is one step.</summary>
+    Public Class UndoRedo
+        Private ReadOnly editor As Scintilla
+        Private ReadOnly steps As New List(Of String) From {""}
+        Private current As Integer
+        Private restoring As Boolean
+
+        Friend Sub New(ByVal editor As Scintilla)
+            Me.editor = editor
+            AddHandler editor.TextChanged, AddressOf Record
+        End Sub
+
+        Private Sub Record(ByVal sender As Object, ByVal e As EventArgs)
+            If restoring OrElse editor.Text = steps(current) Then Return
+            steps.RemoveRange(current + 1, steps.Count - current - 1)
+            steps.Add(editor.Text)
+            current += 1
+        End Sub
+
+        Public ReadOnly Property CanUndo As Boolean
+            Get
+                Return current > 0
+            End Get
+        End Property
+
+        Public ReadOnly Property CanRedo As Boolean
+            Get
+                Return current < steps.Count - 1
+            End Get
+        End Property
+
+        Public Sub Undo()
+            If CanUndo Then Restore(current - 1)
+        End Sub
+
+        Public Sub Redo()
+            If CanRedo Then Restore(current + 1)
+        End Sub
+
+        Private Sub Restore(ByVal index As Integer)
+            current = index
+            restoring = True
+            editor.Text = steps(index)
+            restoring = False
+        End Sub
     End Class
 
     Public Class Margin
