@@ -36,7 +36,7 @@ Public Class ServerTests
                 Dim main = Start()
                 Answer(Choose("7"), Choose("hallo.lua"))
                 main.LUAScriptoeffenenMenuItem.PerformClick()
-                WaitFor(Function() main.TabControl1.SelectedTab.Text = "Turtle - hallo.lua")
+                WaitFor(Function() main.TabControl1.SelectedTab?.Text = "Turtle - hallo.lua")
                 Assert.Equal("print(""hallo"")", Editor(main).Text)
                 Assert.Equal(1, main.TabControl1.TabCount)
             End Sub)
@@ -70,7 +70,7 @@ Public Class ServerTests
                 Dim main = Start()
                 Answer(Choose("8"), Choose("start.lua"))
                 main.LUAScriptoeffenenMenuItem.PerformClick()
-                WaitFor(Function() main.TabControl1.SelectedTab.Text = "8 - start.lua")
+                WaitFor(Function() main.TabControl1.SelectedTab?.Text = "8 - start.lua")
                 Editor(main).Text = "x = 2"
                 main.SpeichernMenuItem.PerformClick()
                 WaitFor(Function() File.ReadAllText(Path.Combine(DataFolder, User, "8", "start.lua")) = "x = 2")
