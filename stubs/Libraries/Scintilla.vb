@@ -80,9 +80,10 @@ Namespace ScintillaNET
         End Sub
 
         Private Sub Record(ByVal sender As Object, ByVal e As EventArgs)
-            If restoring OrElse editor.Text = steps(current) Then Return
+            Dim text As String = editor.Text
+            If restoring OrElse text = steps(current) Then Return
             steps.RemoveRange(current + 1, steps.Count - current - 1)
-            steps.Add(editor.Text)
+            steps.Add(text)
             current += 1
         End Sub
 
