@@ -13,6 +13,7 @@ Public Module Harness
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly answers As New Queue(Of Action(Of Form))
     Private ReadOnly handled As New HashSet(Of Form)
+    Private pending As Action
     Private failure As Exception
 
     Private Function StartServer() As String
@@ -38,17 +39,21 @@ Public Module Harness
         handled.Clear()
         Messages.Clear()
         failure = Nothing
+        pending = Nothing
         Dim worker As New Thread(
             Sub()
                 Dim timer As New Windows.Forms.Timer With {.Interval = 50}
                 AddHandler timer.Tick, AddressOf AnswerDialog
                 timer.Start()
+                Dim runner As New StepRunner()
+                Application.AddMessageFilter(runner)
                 Try
                     body()
                 Catch ex As Exception
                     failure = If(failure, ex)
                 Finally
                     timer.Dispose()
+                    Application.RemoveMessageFilter(runner)
                     With TecEdit.My.MyProject.Forms
                         .frmMain = Nothing : .diaLogin = Nothing : .diaChooseComputer = Nothing : .diaChooseFile = Nothing
                         .diaChooseFilename = Nothing : .diaReportBug = Nothing : .diaAbout = Nothing : .diaException = Nothing
@@ -76,16 +81,30 @@ Public Module Harness
         Messages.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
         ' The step runs from the message loop, not inside this tick, so that the dialogs it opens get answered too.
         Dim [step] As Action(Of Form) = If(answers.Count = 0, Nothing, answers.Dequeue())
-        dialog.BeginInvoke(Sub()
-                               Try
-                                   If [step] Is Nothing Then Throw New Xunit.Sdk.XunitException("Unexpected dialog: " & Messages.Last())
-                                   [step](dialog)
-                               Catch ex As Exception
-                                   failure = If(failure, ex)
-                                   dialog.DialogResult = DialogResult.Abort
-                               End Try
-                           End Sub)
+        pending = Sub()
+                      Try
+                          If [step] Is Nothing Then Throw New Xunit.Sdk.XunitException("Unexpected dialog: " & Messages.Last())
+                          [step](dialog)
+                      Catch ex As Exception
+                          failure = If(failure, ex)
+                          dialog.DialogResult = DialogResult.Abort
+                      End Try
+                  End Sub
     End Sub
+
+    ''' <summary>Runs the pending step when the dialog's own loop takes its next message, where a user's click or key
+    ''' is handled: that loop then ends before what the program posted meanwhile (BeginInvoke) runs. Mono runs posted
+    ''' calls inside its wait for the next message, before the loop could see that the dialog has closed.</summary>
+    Private Class StepRunner
+        Implements IMessageFilter
+
+        Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            Dim [step] As Action = pending
+            pending = Nothing
+            If [step] IsNot Nothing Then [step]()
+            Return False
+        End Function
+    End Class
 
     Private Sub Unhandle(ByVal sender As Object, ByVal e As EventArgs)
         Dim dialog As Form = CType(sender, Form)

@@ -68,10 +68,13 @@ Public Class MainTests
         Run(Sub()
                 Dim main = Start()
                 Editor(main).Text = "x = 3"
-                Answer(Choosing(main.SaveFileDialog1, Path.GetFullPath("fehlt/neu.lua")), Press(DialogResult.OK), Choosing(main.SaveFileDialog1, Path.GetFullPath("neu.lua")))
+                Answer(Choosing(main.SaveFileDialog1, Path.GetFullPath("fehlt/neu.lua")), Press(DialogResult.OK),
+                       Choosing(main.SaveFileDialog1, Path.GetFullPath("fehlt/neu.lua")), Press(DialogResult.OK),
+                       Choosing(main.SaveFileDialog1, Path.GetFullPath("neu.lua")))
                 main.SpeichernMenuItem.PerformClick()
                 WaitFor(Function() File.Exists("neu.lua"))
                 Assert.StartsWith("Der angewählte Pfad existiert nicht!", Messages(1))
+                Assert.StartsWith("Der angewählte Pfad existiert nicht!", Messages(3))
                 Assert.Equal("x = 3", File.ReadAllText("neu.lua"))
                 Assert.Equal("neu.lua", main.TabControl1.SelectedTab.Text)
             End Sub)
