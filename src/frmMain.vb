@@ -11,6 +11,7 @@ Public Class frmMain
     Public choosenfile As String
     Public choosendesc As String
     Dim contexttab As Integer
+    Dim savetab As TabPage
 
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -271,14 +272,13 @@ Public Class frmMain
             HTTPFileWrite.Post.Add("id", CType(TabControl1.SelectedTab.Tag, TagData).id.ToString())
             HTTPFileWrite.Post.Add("file", CType(TabControl1.SelectedTab.Tag, TagData).filename)
             HTTPFileWrite.Post.Add("content", clsCrypto.ToBase64(CType(TabControl1.SelectedTab.Controls(0), Scintilla).Text))
-            CType(TabControl1.SelectedTab.Tag, TagData).saved = True
+            savetab = TabControl1.SelectedTab
             HTTPFileWrite.SubmitASync()
         Else
 
             If CType(TabControl1.SelectedTab.Tag, TagData).path = "" Then
                 SaveFileDialog1.FileName = CType(TabControl1.SelectedTab.Tag, TagData).filename
                 SaveFileDialog1.ShowDialog()
-                CType(TabControl1.SelectedTab.Tag, TagData).saved = True
             Else
                 SaveCurrentTabPage()
             End If
@@ -292,9 +292,9 @@ Public Class frmMain
         BeginInvoke(New MethodInvoker(AddressOf SaveCurrentTabPage))
     End Sub
     Public Sub SaveCurrentTabPage()
-        CType(TabControl1.SelectedTab.Tag, TagData).saved = True
         Try
             IO.File.WriteAllText(IO.Path.Combine(CType(TabControl1.SelectedTab.Tag, TagData).path, CType(TabControl1.SelectedTab.Tag, TagData).filename), CType(TabControl1.SelectedTab.Controls(0), Scintilla).Text)
+            CType(TabControl1.SelectedTab.Tag, TagData).saved = True
         Catch e As ArgumentNullException
             diaException.ShowDialog()
         Catch e As ArgumentException
@@ -323,9 +323,9 @@ Public Class frmMain
     End Sub
 
     Private Sub localsave_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles localsave.FileOk
-        CType(TabControl1.SelectedTab.Tag, TagData).saved = True
         Try
             IO.File.WriteAllText(localsave.FileName, CType(TabControl1.SelectedTab.Controls(0), Scintilla).Text)
+            CType(TabControl1.SelectedTab.Tag, TagData).saved = True
         Catch ex As ArgumentNullException
             diaException.ShowDialog()
         Catch ex As ArgumentException
@@ -415,7 +415,7 @@ Public Class frmMain
         If diaChooseComputer.ShowDialog() = Windows.Forms.DialogResult.OK Then
             result = diaChooseFilename.ShowDialog()
             If result = Windows.Forms.DialogResult.OK Then
-                CType(TabControl1.SelectedTab.Tag, TagData).saved = True
+                savetab = TabControl1.SelectedTab
                 HTTPFileWrite = New HTTPPostRequest(hostname & "setcontent.php")
                 HTTPFileWrite.Post.Clear()
                 HTTPFileWrite.Post.Add("user", username)
@@ -441,6 +441,7 @@ Public Class frmMain
     End Sub
 
     Private Sub HTTPFileWrite_SubmitComplete(ByVal sender As Object, ByVal e As HttpPostRequestLib.Net.SubmitEventArgs) Handles HTTPFileWrite.SubmitComplete
+        If e.Result.Trim() = "1" Then CType(savetab.Tag, TagData).saved = True
     End Sub
 
     Private Sub UpdateController1_checkForUpdatesCompleted(sender As Object, e As updateSystemDotNet.appEventArgs.checkForUpdatesCompletedEventArgs) Handles UpdateController1.checkForUpdatesCompleted

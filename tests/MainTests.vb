@@ -68,15 +68,24 @@ Public Class MainTests
         Run(Sub()
                 Dim main = Start()
                 Editor(main).Text = "x = 3"
+                Dim tag = CType(main.TabControl1.SelectedTab.Tag, TecEdit.TagData)
+                Answer(Press(DialogResult.Cancel))
+                main.SpeichernMenuItem.PerformClick()
+                Assert.False(tag.saved)
                 Answer(Choosing(main.SaveFileDialog1, Path.GetFullPath("fehlt/neu.lua")), Press(DialogResult.OK),
-                       Choosing(main.SaveFileDialog1, Path.GetFullPath("fehlt/neu.lua")), Press(DialogResult.OK),
-                       Choosing(main.SaveFileDialog1, Path.GetFullPath("neu.lua")))
+                       Choosing(main.SaveFileDialog1, Path.GetFullPath("fehlt/neu.lua")), Press(DialogResult.OK), Press(DialogResult.Cancel))
+                main.SpeichernMenuItem.PerformClick()
+                WaitFor(Function() Messages.Count = 6)
+                Assert.StartsWith("Der angewählte Pfad existiert nicht!", Messages(2))
+                Assert.StartsWith("Der angewählte Pfad existiert nicht!", Messages(4))
+                Assert.False(tag.saved)
+                ' The tab now names the missing folder: saving again tells so first.
+                Answer(Press(DialogResult.OK), Choosing(main.SaveFileDialog1, Path.GetFullPath("neu.lua")))
                 main.SpeichernMenuItem.PerformClick()
                 WaitFor(Function() File.Exists("neu.lua"))
-                Assert.StartsWith("Der angewählte Pfad existiert nicht!", Messages(1))
-                Assert.StartsWith("Der angewählte Pfad existiert nicht!", Messages(3))
                 Assert.Equal("x = 3", File.ReadAllText("neu.lua"))
                 Assert.Equal("neu.lua", main.TabControl1.SelectedTab.Text)
+                Assert.True(tag.saved)
             End Sub)
     End Sub
 
@@ -96,6 +105,13 @@ Public Class MainTests
                 main.LokalSpeichernMenuItem.PerformClick()
                 Assert.StartsWith("Der angewählte Pfad existiert nicht!", Messages(2))
                 Assert.Equal("x = 4", File.ReadAllText("zweite.lua"))
+                Editor(main).Text = "x = 5"
+                Answer(Sub(dialog)
+                           Choosing(main.localsave, Path.GetFullPath("fehlt/kopie.lua"))(dialog)
+                           dialog.DialogResult = DialogResult.Cancel
+                       End Sub, Press(DialogResult.OK))
+                main.LokalSpeichernMenuItem.PerformClick()
+                Assert.False(CType(main.TabControl1.SelectedTab.Tag, TecEdit.TagData).saved)
             End Sub)
     End Sub
 

@@ -72,8 +72,14 @@ Public Class ServerTests
                 main.LUAScriptoeffenenMenuItem.PerformClick()
                 WaitFor(Function() main.TabControl1.SelectedTab?.Text = "8 - start.lua")
                 Editor(main).Text = "x = 2"
+                Dim tag = CType(main.TabControl1.SelectedTab.Tag, TecEdit.TagData)
+                ' The server refuses the request: the tab stays unsaved.
+                main.password = "falsch"
                 main.SpeichernMenuItem.PerformClick()
-                WaitFor(Function() File.ReadAllText(Path.Combine(DataFolder, User, "8", "start.lua")) = "x = 2")
+                Assert.False(tag.saved)
+                main.password = TecEdit.clsCrypto.MD5StringHash(Password)
+                main.SpeichernMenuItem.PerformClick()
+                WaitFor(Function() tag.saved AndAlso File.ReadAllText(Path.Combine(DataFolder, User, "8", "start.lua")) = "x = 2")
             End Sub)
     End Sub
 
@@ -94,7 +100,7 @@ Public Class ServerTests
                 Assert.Equal("9 - neu.lua", main.TabControl1.SelectedTab.Text)
                 Assert.True(CType(main.TabControl1.SelectedTab.Tag, TecEdit.TagData).online)
                 Dim saved = Path.Combine(DataFolder, User, "9", "neu.lua")
-                WaitFor(Function() File.Exists(saved) AndAlso File.ReadAllText(saved) = "print(""Grüße"")")
+                WaitFor(Function() File.Exists(saved) AndAlso File.ReadAllText(saved) = "print(""Grüße"")" AndAlso CType(main.TabControl1.SelectedTab.Tag, TecEdit.TagData).saved)
             End Sub)
     End Sub
 
