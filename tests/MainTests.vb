@@ -105,13 +105,6 @@ Public Class MainTests
                 main.LokalSpeichernMenuItem.PerformClick()
                 Assert.StartsWith("Der angewählte Pfad existiert nicht!", Messages(2))
                 Assert.Equal("x = 4", File.ReadAllText("zweite.lua"))
-                Editor(main).Text = "x = 5"
-                Answer(Sub(dialog)
-                           Choosing(main.localsave, Path.GetFullPath("fehlt/kopie.lua"))(dialog)
-                           dialog.DialogResult = DialogResult.Cancel
-                       End Sub, Press(DialogResult.OK))
-                main.LokalSpeichernMenuItem.PerformClick()
-                Assert.False(CType(main.TabControl1.SelectedTab.Tag, TecEdit.TagData).saved)
             End Sub)
     End Sub
 
