@@ -39,16 +39,16 @@ Public Class frmMain
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         System.Net.WebRequest.DefaultWebProxy = Nothing
-        Dim FileRead As HTTPPostRequest
+        Dim LoginRequest As HTTPPostRequest
         Try
             If IO.File.Exists("login") Then
                 hostname = IO.File.ReadAllText("login").Split(Chr(13))(0)
                 username = IO.File.ReadAllText("login").Split(Chr(13))(1).Replace(vbCrLf, "").Trim()
                 password = IO.File.ReadAllText("login").Split(Chr(13))(2).Replace(vbCrLf, "").Trim()
-                FileRead = New HTTPPostRequest(hostname & "login.php")
-                FileRead.Post.Add("user", username)
-                FileRead.Post.Add("pass", password)
-                If FileRead.Submit().Trim() = "1" Then
+                LoginRequest = New HTTPPostRequest(hostname & "login.php")
+                LoginRequest.Post.Add("user", username)
+                LoginRequest.Post.Add("pass", password)
+                If LoginRequest.Submit().Trim() = "1" Then
                     UpdateController1.checkForUpdatesAsync()
                 Else
                     MessageBox.Show("Deine Benutzerdaten stimmen nicht überein! Bitte versuche es erneut.", "TecEdit", MessageBoxButtons.OK, MessageBoxIcon.Error)
