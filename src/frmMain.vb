@@ -158,7 +158,6 @@ Public Class frmMain
     End Sub
 
     Private Sub HTTPFileRead_SubmitComplete(ByVal sender As System.Object, ByVal e As HttpPostRequestLib.Net.SubmitEventArgs) Handles HTTPFileRead.SubmitComplete
-        Dim valuetosend As SubmitEventArgs = e
         Dim computername As String
         If choosendesc = "" Then
             computername = choosencomputer.ToString() & " - " & choosenfile
@@ -166,7 +165,7 @@ Public Class frmMain
             computername = choosendesc.ToString() & " - " & choosenfile
         End If
         Me.Invoke(Sub() Me.CloseInitPage())
-        Me.Invoke(Sub() Me.newPage(computername, "", choosenfile, choosencomputer, valuetosend.Result))
+        Me.Invoke(Sub() Me.newPage(computername, "", choosenfile, choosencomputer, e.Result))
     End Sub
 
     Private Sub StatusBarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusleisteMenuItem.Click
