@@ -162,7 +162,7 @@ Public Class frmMain
         If choosendesc = "" Then
             computername = choosencomputer.ToString() & " - " & choosenfile
         Else
-            computername = choosendesc.ToString() & " - " & choosenfile
+            computername = choosendesc & " - " & choosenfile
         End If
         Me.Invoke(Sub() Me.CloseInitPage())
         Me.Invoke(Sub() Me.newPage(computername, "", choosenfile, choosencomputer, e.Result))
@@ -429,7 +429,7 @@ Public Class frmMain
                 If choosendesc = "" Then
                     computername = choosencomputer.ToString() & " - " & choosenfile
                 Else
-                    computername = choosendesc.ToString() & " - " & choosenfile
+                    computername = choosendesc & " - " & choosenfile
                 End If
                 TabControl1.SelectedTab.Text = computername
             End If
